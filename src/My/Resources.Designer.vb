@@ -1,0 +1,6 @@
+Namespace My
+Class Resources
+    Public Sub New()
+    End Sub
+End Class
+End Namespace
