@@ -1,0 +1,3 @@
+Public Class FormPreview
+
+End Class
