@@ -130,9 +130,11 @@ Public Class Main
         If mode = 0 And ListFiles.SelectedIndex > 0 Then NewIndex = ListFiles.SelectedIndex - 1
         If NewIndex = -1 Then Exit Sub
         ' The insert must come first, while SelectedItem still holds the item being moved. The
-        ' removal then takes out the original.
+        ' removal then takes out the original by the index it had before the insert, one further
+        ' on when moving up, as Mono's ListBox does not move SelectedIndex on with the item.
+        Dim OldIndex As Integer = ListFiles.SelectedIndex
         ListFiles.Items.Insert(NewIndex, ListFiles.SelectedItem)
-        ListFiles.Items.RemoveAt(ListFiles.SelectedIndex)
+        ListFiles.Items.RemoveAt(OldIndex + 1 - mode)
         ListFiles.SelectedIndex = NewIndex - mode
     End Sub
 
