@@ -45,7 +45,8 @@ Public Class Main
         If OpenFileDialog1.FileName = "" Then Exit Sub
         For I = 1 To OpenFileDialog1.FileNames.Length
             ' Item text is the file name, 100 spaces, a comma and the full path. GlueIT and
-            ' SaveProyect split on the comma and read element 1 as the path.
+            ' SaveProyect split on the 100 spaces and comma together and read element 1 as the path,
+            ' so a comma in the name or the path is kept.
             ListFiles.Items.Add(OpenFileDialog1.SafeFileNames(I - 1) & Space(100) & "," & OpenFileDialog1.FileNames(I - 1))
         Next
     End Sub
@@ -151,7 +152,7 @@ Public Class Main
         ScrollPreview.Value = 0
         ReDim Layers(ListFiles.Items.Count - 1)
         For I = 0 To ListFiles.Items.Count - 1
-            TmpS = Split(ListFiles.Items(I), ",")
+            TmpS = Split(ListFiles.Items(I), Space(100) & ",")
             Layers(I) = Bitmap.FromFile(TmpS(1))
         Next
         If NumericColumns.Value > 0 Then
@@ -287,7 +288,7 @@ Public Class Main
         Dim TmpS(1) As String
         Dim SaveString As String = ""
         For I = 0 To ListFiles.Items.Count - 1
-            TmpS = Split(ListFiles.Items(I), ",")
+            TmpS = Split(ListFiles.Items(I), Space(100) & ",")
             ' Only the path part of each item is stored, one per line, and the file is
             ' overwritten.
             SaveString = SaveString & TmpS(1) & vbNewLine

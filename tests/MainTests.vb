@@ -8,7 +8,8 @@ Public Class MainTests
 
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
     Private ReadOnly Form As New Main
-    Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    ' The comma in the folder's name checks that a path is read whole from a list item.
+    Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ", frames")
     ' The side of a frame, large enough that no window is held at a minimum width.
     Private Const Side As Integer = 64
 
