@@ -31,7 +31,8 @@ Public Class Main
         End If
         ' Moving the scroll bar by hand stops playback.
         Timer1.Enabled = False
-        DrawLayer(ScrollPreview.Value)
+        ' Value only takes the new position after this event, so the frame comes from NewValue.
+        DrawLayer(e.NewValue)
 
     End Sub
 
@@ -150,6 +151,12 @@ Public Class Main
         ' The scroll value returns to frame 0 because Maximum is set again below to the new last
         ' index.
         ScrollPreview.Value = 0
+        ' The frames of the last glue are released before the new ones are loaded.
+        If TypeName(Layers) <> "Nothing" Then
+            For Each Layer In Layers
+                If Layer IsNot Nothing Then Layer.Dispose()
+            Next
+        End If
         ReDim Layers(ListFiles.Items.Count - 1)
         For I = 0 To ListFiles.Items.Count - 1
             TmpS = Split(ListFiles.Items(I), Space(100) & ",")
@@ -188,6 +195,7 @@ Public Class Main
             ' direction.
             If CCol >= CInt(Columns) Then CCol = 0 : CRow += AddRow
         Next
+        GR.Dispose()
         ImagePreview("Preview Image Size = " & GluitImage.Width & " x " & GluitImage.Height & " Tiles = " & Str(Columns) & " x" & Str(CInt(Rows)))
         ' The scroll value is used directly as the frame index. LargeChange is 1, so the user can
         ' scroll all the way to Maximum.
@@ -224,7 +232,8 @@ Public Class Main
         GM = PicturePreview.CreateGraphics
         GM.DrawImage(PictureAlphaGrid.Image, New Rectangle(0, 0, 256, 256))
         GM.DrawImage(Layers(LayerIndex), New Rectangle(0, 0, Layers(0).Width, Layers(0).Height))
-        ToolTip1.SetToolTip(PicturePreview, "Frame " & ScrollPreview.Value + 1)
+        GM.Dispose()
+        ToolTip1.SetToolTip(PicturePreview, "Frame " & LayerIndex + 1)
     End Sub
 
     Private Sub ButtonDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDel.Click
