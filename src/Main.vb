@@ -11,7 +11,7 @@ Public Class Main
 
     End Sub
 
-    Private Sub MenuStrip1_ItemClicked(ByVal sender As System.Object, _
+    Private Sub MenuGluIT_ItemClicked(ByVal sender As System.Object, _
                  ByVal e As ToolStripItemClickedEventArgs) _
                  Handles MenuGluIT.ItemClicked
 
@@ -24,7 +24,7 @@ Public Class Main
 
     End Sub
 
-    Private Sub HScrollBar1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles ScrollPreview.Scroll
+    Private Sub ScrollPreview_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles ScrollPreview.Scroll
         ' Layers is only filled by GlueIT, so nothing can be shown before the first glue.
         If TypeName(Layers) = "Nothing" Then
             Exit Sub
@@ -36,7 +36,7 @@ Public Class Main
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAdd.Click
+    Private Sub ButtonAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAdd.Click
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.Multiselect = True
         OpenFileDialog1.Filter = "PNG|*.png|BMP|*.bmp"
@@ -68,7 +68,7 @@ Public Class Main
 
     End Sub
 
-    Private Sub NumericUpDown2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericDelay.ValueChanged
+    Private Sub NumericDelay_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericDelay.ValueChanged
         ' The designer limits NumericDelay to 50..5000, so the interval is always a valid positive
         ' number.
         Timer1.Interval = NumericDelay.Value
@@ -78,12 +78,12 @@ Public Class Main
 
     End Sub
 
-    Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExit.Click
+    Private Sub ButtonExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExit.Click
         End
 
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGlueIT.Click
+    Private Sub ButtonGlueIT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGlueIT.Click
         Me.GlueIT()
     End Sub
 

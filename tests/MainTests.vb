@@ -85,7 +85,7 @@ Public Class MainTests
         Next
         CType(Part(Form, "NumericColumns"), NumericUpDown).Value = Columns
         CType(Part(Form, "CheckDownUp"), CheckBox).Checked = DownUp
-        Click("Button1_Click_1")
+        Click("ButtonGlueIT_Click")
         Return Part(Form, "GluitImage")
     End Function
 
@@ -182,7 +182,7 @@ Public Class MainTests
 
     <Fact>
     Public Sub GlueOnAnEmptyListDoesNothing()
-        Click("Button1_Click_1")
+        Click("ButtonGlueIT_Click")
         Assert.Null(Part(Form, "Layers"))
         Assert.False(Preview().Visible)
     End Sub
@@ -220,7 +220,7 @@ Public Class MainTests
         Assert.False(Timer.Enabled)
         Click("ButtonPlay_Click")
         Scroll.Value = 2
-        Run("HScrollBar1_Scroll", Scroll, New ScrollEventArgs(ScrollEventType.ThumbPosition, 2))
+        Run("ScrollPreview_Scroll", Scroll, New ScrollEventArgs(ScrollEventType.ThumbPosition, 2))
         Assert.False(Timer.Enabled)
         Assert.Equal("Frame 3", Tip.GetToolTip(Box))
     End Sub
