@@ -218,7 +218,7 @@ Public Class Main
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         DrawLayer(ScrollPreview.Value)
         ' Playback loops back to the first frame once it reaches the last one.
-        If ScrollPreview.Value >= ScrollPreview.Maximum Then ScrollPreview.Value = 0 Else ScrollPreview.Value += +1
+        If ScrollPreview.Value >= ScrollPreview.Maximum Then ScrollPreview.Value = 0 Else ScrollPreview.Value += 1
 
     End Sub
     ''' <summary>
@@ -278,7 +278,7 @@ Public Class Main
     End Sub
     Private Sub LoadProyect(ByVal FileName)
         '***Load File With My Commands ****
-        Dim AString, GetFiles() As String
+        Dim GetFiles() As String
         Dim fileReader As String
         fileReader = My.Computer.FileSystem.ReadAllText(FileName)
         GetFiles = Split(fileReader, vbNewLine)
